@@ -148,7 +148,7 @@ Partial Class NS_PathologyRequest
         Else
             grdPatients.DataSource = dt_Patdetails
             grdPatients.DataBind()
-            RunScript("ShowError('Info','Could not find pathology request. ')")
+            RunScript("ShowError('Info','Could not find pathology request. ');")
         End If
     End Sub
     Protected Sub grdPatients_PageIndexChanging(ByVal sender As Object, ByVal e As GridViewPageEventArgs) Handles grdPatients.PageIndexChanging
@@ -341,7 +341,7 @@ Partial Class NS_PathologyRequest
                 txtComents.Value = row("COMMENTS").ToString()
             End If
         Else
-            RunScript("ShowError('Info','Could not find pathology request. ')")
+            RunScript("ShowError('Info','Could not find pathology request. ');")
         End If
         objGenFunc.RunScript(Me, "Adjustpathology();", False)
     End Sub
