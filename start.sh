@@ -17,7 +17,7 @@ pg_ctlcluster 15 main status > /dev/null || pg_ctlcluster 15 main start
 if [ -z "$(su postgres -c "psql -tAc \"SELECT 1 FROM pg_roles WHERE rolname = 'mediware'\"")" ]; then
     su postgres -c "psql -qc \"CREATE ROLE mediware LOGIN PASSWORD 'mediware'\"" && su postgres -c "createdb -O mediware mediware"
 fi
-PGPASSWORD=mediware psql -h 127.0.0.1 -U mediware -d mediware -q -v ON_ERROR_STOP=1 -f src/schema.sql 2> /dev/null
+PGPASSWORD=mediware PGOPTIONS="-c client_min_messages=warning" psql -h 127.0.0.1 -U mediware -d mediware -q -v ON_ERROR_STOP=1 -f src/schema.sql
 
 [ -f .run/nginx.pid ] && nginx -p "$PWD/" -c "$PWD/nginx.conf" -s stop && sleep 1
 pkill -f "fastcgi-mono-server4.exe /applications=/:$PWD/site" && sleep 1
