@@ -8,6 +8,7 @@ npm ci --no-audit --no-fund --loglevel=error
 
 rm -rf site && mkdir -p site/bin site/NS site/CSS site/jqueryui/js .run
 cp src/web.config site/
+cp -r src/Img site/
 cp src/bin/Debug/net48/*.dll site/bin/
 cp node_modules/jquery/dist/jquery.min.js site/jqueryui/js/
 cp node_modules/jquery-datetimepicker/build/jquery.datetimepicker.full.js site/jqueryui/js/jquery.datetimepicker.js
