@@ -12,8 +12,8 @@ Public Class DomainTests
             .History = History, .OperationDate = #12/10/2026#, .Specimen = "Biopsy", .SpecimenNine = "Node 9", .Comments = "Urgent"}
     End Function
 
-    Private Function Search(ByVal PatientNo As String) As DataTable
-        Return Micro.SearchPathologyRequest(" AND PATHOLOGY.pt_no = '" & PatientNo & "' AND PD_CODE is null AND PR_SLNO is null")
+    Friend Shared Function Search(ByVal PatientNo As String) As DataTable
+        Return New MicroBiologyBLL().SearchPathologyRequest(" AND PATHOLOGY.pt_no = '" & PatientNo & "' AND PD_CODE is null AND PR_SLNO is null")
     End Function
 
     <Fact>

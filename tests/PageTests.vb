@@ -91,7 +91,7 @@ Public Class PageTests
         Assert.Equal("10/12/2026", page.Fields("txtDate"))
         Assert.Equal("Node 5", page.Fields("txtTS5"))
         Assert.DoesNotContain("disabled", page.Tag("btnDelete"))
-        Assert.Single(Micro.SearchPathologyRequest(" AND PATHOLOGY.pt_no = 'P1003' AND PD_CODE is null AND PR_SLNO is null").Select("pa_code = " & code))
+        Assert.Single(DomainTests.Search("P1003").Select("pa_code = " & code))
     End Sub
 
     <Fact>
