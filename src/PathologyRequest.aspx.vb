@@ -76,7 +76,7 @@ Partial Class NS_PathologyRequest
                         If genderindic <> "" Then genderindic = genderindic + " "
                         genderindic = genderindic & Pt_info.Rows(0)("PTN_DAYAGE") & "D"
                     End If
-                    divLbl_PatientName.InnerHtml = PatientName + "&nbsp;,&nbsp;  <span>" + genderindic + "</span>"
+                    divLbl_PatientName.InnerHtml = HttpUtility.HtmlEncode(PatientName) + "&nbsp;,&nbsp;  <span>" + genderindic + "</span>"
                 End If
                 divLbl_IpNo.InnerText = IpNo
                 If (IpNo.Length > 0) Then

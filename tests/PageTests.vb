@@ -43,6 +43,20 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub MarkupInAStoredNameShowsAsTextInTheHeaderAndTheFindList()
+        Using con As New Npgsql.NpgsqlConnection(Configuration.ConfigurationManager.ConnectionStrings("Mediware").ConnectionString),
+              cmd As New Npgsql.NpgsqlCommand("INSERT INTO patient VALUES ('P1004', 'MS.', 'LEELA <B>NAIR</B>', 'F', '1980-01-01') ON CONFLICT DO NOTHING", con)
+            con.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Micro.SavPathologyRequest(DomainTests.NewRequest("Listed", "P1004"))
+        Dim page As New PageClient("Pt_No=P1004&IpNo=IP5001&AdmitDate=01/12/2026&DoCode=D01")
+        Assert.StartsWith("Ms. Leela &lt;B&gt;Nair&lt;/B&gt;&nbsp;", page.Inner("divLbl_PatientName"))
+        page.PostBack("btnViewPrevious")
+        Assert.Contains("MS. LEELA &lt;B&gt;NAIR&lt;/B&gt;</span>", page.Html)
+    End Sub
+
+    <Fact>
     Public Sub MissingOrUnknownPatientLeavesTheHeaderBlankAndIsLogged()
         Dim log As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../site/App_Data/ErrorLog.txt")
         Dim logged As Long = If(File.Exists(log), New FileInfo(log).Length, 0)

@@ -920,7 +920,7 @@ Namespace ASP
         Public Sub __DataBinding__control31(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim dataBindingExpressionBuilderTarget As Label = CType(sender, Label)
             Dim Container As IDataItemContainer = CType(dataBindingExpressionBuilderTarget.BindingContainer, IDataItemContainer)
-            dataBindingExpressionBuilderTarget.Text = System.Convert.ToString(Eval("SAC_ALIAS").ToString().Replace(".", "") & ". " & Eval("PTC_PTNAME"), System.Globalization.CultureInfo.CurrentCulture)
+            dataBindingExpressionBuilderTarget.Text = System.Web.HttpUtility.HtmlEncode(System.Convert.ToString(Eval("SAC_ALIAS").ToString().Replace(".", "") & ". " & Eval("PTC_PTNAME"), System.Globalization.CultureInfo.CurrentCulture))
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
