@@ -535,7 +535,7 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control14(ByVal __ctrl As Control)
             Dim hcf, ts4, ts5, ts6, ts7, ts8, ts9, coments, rf, elsf, cd As HtmlTextArea
-            Dim requestDate As HtmlInputText
+            Dim operationDate As HtmlInputText
             Dim ts, ts1, ts2, ts3 As HtmlTextArea
             Dim parser As IParserAccessor = __ctrl
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(9614, 448, True))
@@ -551,8 +551,8 @@ Namespace ASP
             cd = Me.__BuildControltxtCD()
             parser.AddParsedSubObject(cd)
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(11097, 349, True))
-            requestDate = Me.__BuildControltxtDate()
-            parser.AddParsedSubObject(requestDate)
+            operationDate = Me.__BuildControltxtDate()
+            parser.AddParsedSubObject(operationDate)
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(11446, 311, True))
             ts = Me.__BuildControltxtTS()
             parser.AddParsedSubObject(ts)
@@ -901,7 +901,6 @@ Namespace ASP
 
         Public Sub __DataBind__control30(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-            Dim Container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
             target.SetDataBoundString(0, System.Convert.ToString(Eval("PA_CODE"), System.Globalization.CultureInfo.CurrentCulture))
             target.SetDataBoundString(1, System.Convert.ToString(Eval("PT_NO"), System.Globalization.CultureInfo.CurrentCulture))
             target.SetDataBoundString(2, System.Convert.ToString(Eval("IP_NO"), System.Globalization.CultureInfo.CurrentCulture))
@@ -919,8 +918,7 @@ Namespace ASP
 
         Public Sub __DataBinding__control31(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim dataBindingExpressionBuilderTarget As Label = CType(sender, Label)
-            Dim Container As IDataItemContainer = CType(dataBindingExpressionBuilderTarget.BindingContainer, IDataItemContainer)
-            dataBindingExpressionBuilderTarget.Text = System.Web.HttpUtility.HtmlEncode(System.Convert.ToString(Eval("SAC_ALIAS").ToString().Replace(".", "") & ". " & Eval("PTC_PTNAME"), System.Globalization.CultureInfo.CurrentCulture))
+            dataBindingExpressionBuilderTarget.Text = System.Web.HttpUtility.HtmlEncode(Eval("SAC_ALIAS").ToString().Replace(".", "") & ". " & Eval("PTC_PTNAME"))
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
