@@ -140,7 +140,7 @@ Partial Class NS_PathologyRequest
         Dim patientBLL As New Cylaza.Mediware.CAS.Domain.PatientBLL
         Dim microBLL As New Cylaza.Mediware.CAS.Domain.MicroBiologyBLL
         ReturnString = ""
-        ReturnString = ReturnString & " AND PATHOLOGY.pt_no = '" & Replace(CStr(Request("Pt_No")), "'", "''") & "' AND PD_CODE is null AND PR_SLNO is null"
+        ReturnString = ReturnString & " AND PATHOLOGY.pt_no = '" & Replace(Request("Pt_No"), "'", "''") & "' AND PD_CODE is null AND PR_SLNO is null"
         dt_Patdetails = microBLL.SearchPathologyRequest(ReturnString)
         If dt_Patdetails.Rows.Count > 0 Then
             grdPatients.DataSource = dt_Patdetails
