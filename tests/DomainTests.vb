@@ -2,7 +2,7 @@ Imports Cylaza.Mediware.CAS.Core
 Imports Cylaza.Mediware.CAS.Domain
 Imports Xunit
 
-' The rules that the page's jobs rest on, through the BLL classes against the database that start.sh loads.
+' The rules that the page rests on, through the BLL classes against the database that start.sh loads.
 Public Class DomainTests
     Private ReadOnly Micro As New MicroBiologyBLL
     Private ReadOnly Serial As String = Guid.NewGuid().ToString("N").Substring(0, 12)

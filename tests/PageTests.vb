@@ -2,7 +2,7 @@ Imports System.IO
 Imports Cylaza.Mediware.CAS.Domain
 Imports Xunit
 
-' The jobs of ../shared/JOBS.md, over HTTP against the site that start.sh serves, posting back as the browser does.
+' What a nurse does on the page, over HTTP against the site that start.sh serves, posting back as the browser does.
 Public Class PageTests
     Private Const Patient1 As String = "Pt_No=P1001&IpNo=IP5001&AdmitDate=01/12/2026&DoCode=D01"
     Private Const Patient3 As String = "Pt_No=P1003&IpNo=IP5003&AdmitDate=10/12/2026&DoCode=D07"
@@ -19,7 +19,7 @@ Public Class PageTests
     End Function
 
     <Fact>
-    Public Sub Job1_OpenShowsTheAdmittedPatientsHeader()
+    Public Sub OpenShowsTheAdmittedPatientsHeader()
         Dim page As New PageClient(Patient1)
         Assert.Equal("P1001", page.Inner("divLbl_pId"))
         Assert.StartsWith("Mr. John Mathew&nbsp;,&nbsp;  <span>Male / 40Y 3M", page.Inner("divLbl_PatientName"))
@@ -73,7 +73,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub Job2_OpenFromAProcedureRequestLoadsItsRequest()
+    Public Sub OpenFromAProcedureRequestLoadsItsRequest()
         Dim code As Integer = Micro.SavPathologyRequest(DomainTests.NewRequest("From procedure", , "PD1", Serial))
         Dim page As New PageClient(Patient3 & "&CallFrom=PDREQ&Pdcode=PD1&PrSlno=" & Serial)
         Assert.Equal(code.ToString(), page.Fields("hidPageMode"))
@@ -97,7 +97,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub Job3_SaveStoresANewRequestAndReloadsIt()
+    Public Sub SaveStoresANewRequestAndReloadsIt()
         Dim page As PageClient = SavedFromPage(Patient3, "Saved from page")
         Assert.True(page.Shows("Info", "Pathology Request Saved Successfully"))
         Dim code As Integer = CInt(page.Fields("hidPageMode"))
@@ -117,7 +117,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub Job4_SaveOfTheLoadedRequestUpdatesIt()
+    Public Sub SaveOfTheLoadedRequestUpdatesIt()
         Dim page As PageClient = SavedFromPage(Patient3, "First")
         Dim code As Integer = CInt(page.Fields("hidPageMode"))
         page.Fields("txtHCF") = "Second"
@@ -138,7 +138,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub Job5_DeleteCancelsTheLoadedRequest()
+    Public Sub DeleteCancelsTheLoadedRequest()
         Dim page As PageClient = SavedFromPage(Patient3, "To delete")
         Dim code As Integer = CInt(page.Fields("hidPageMode"))
         page.PostBack("btnDelete")
@@ -157,7 +157,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub Job6_NewClearsTheFormAndForgetsTheRequest()
+    Public Sub NewClearsTheFormAndForgetsTheRequest()
         Dim page As PageClient = SavedFromPage(Patient3, "To forget")
         page.PostBack("BtnNew")
         Assert.Equal("", page.Fields("txtHCF"))
@@ -177,7 +177,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub Job7_FindListsEarlierRequestsTenToAPage()
+    Public Sub FindListsEarlierRequestsTenToAPage()
         Dim codes As New List(Of Integer)
         For i As Integer = 1 To 11
             codes.Add(Micro.SavPathologyRequest(DomainTests.NewRequest("Earlier " & i, "P1002")))
@@ -202,7 +202,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub Job8_RequestPickedFromTheListFillsTheForm()
+    Public Sub RequestPickedFromTheListFillsTheForm()
         Dim code As Integer = Micro.SavPathologyRequest(DomainTests.NewRequest("Picked", "P1001"))
         Dim page As New PageClient(Patient1)
         page.PostBack("btnViewPrevious")
